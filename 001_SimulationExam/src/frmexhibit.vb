@@ -12,6 +12,7 @@ Public Class frmexhibit
         Me.Dispose(False)
     End Sub
     Private Sub getconn()
+        Call opencon()
     End Sub
 
     ''' <summary>
@@ -74,7 +75,7 @@ Public Class frmexhibit
         If dtrfetch.HasRows Then
             dtrfetch.Read()
             'store image URL in a variable
-            TempImage1 = My.Application.Info.DirectoryPath + "\" & dtrfetch("ExhibitPath")
+            TempImage1 = IO.Path.Combine(My.Application.Info.DirectoryPath, dtrfetch("ExhibitPath"))
 
         End If
         dtrfetch.Close()

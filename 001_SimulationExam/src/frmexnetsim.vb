@@ -14,7 +14,7 @@ Public Class frmexnetsim
             Dim psinfo As ProcessStartInfo
 
             ' Starts the simulator from the application folder with the argument "cbtdemo".
-            psinfo = New ProcessStartInfo(My.Application.Info.DirectoryPath + "\CCNASim-Demo.exe", "cbtdemo")
+            psinfo = New ProcessStartInfo(IO.Path.Combine(My.Application.Info.DirectoryPath, "CCNASim-Demo.exe"), "cbtdemo")
             Me.Hide()
 
             pr.StartInfo = psinfo

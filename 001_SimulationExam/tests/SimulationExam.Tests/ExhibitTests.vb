@@ -1,0 +1,40 @@
+Public Class ExhibitTests
+
+    Private Shared Sub ShowExhibit(ByVal qid As String, ByVal previousReport As Boolean)
+        Dim mode As frmmode = OpenForm(Of frmmode)()
+        mode.cboqid.SelectedIndex = mode.cboqid.FindStringExact(qid)
+        mode.rdoprevreport.Checked = previousReport
+        mode.butexhibit.PerformClick()
+    End Sub
+
+    <Fact>
+    Public Sub Exhibit_shows_the_question_picture_centred_in_the_panel()
+        NewPicture("wide.png", 447, 325)
+        NewPicture("tall.png", 447, 511)
+        NewDatabase("INSERT INTO Questions (QId, ExhibitPath) VALUES (7, 'wide.png'), (8, 'tall.png')")
+        RunProgram(Sub()
+                       OpenForm(Of frmexnetsim)().rdoexsim.Checked = True
+                       OpenForm(Of frmexnetsim)().butnext.PerformClick()
+                   End Sub,
+                   Sub() ShowExhibit("7", False),
+                   Sub()
+                       Dim exhibit As frmexhibit = OpenForm(Of frmexhibit)()
+                       Assert.Equal("7", exhibit.lblqid.Text)
+                       Assert.Equal(New Point(156, 42), exhibit.picexhibit.Location)
+                       Assert.True(exhibit.lbltime.Visible)
+                       exhibit.butclose.PerformClick()
+                   End Sub,
+                   Sub()
+                       Assert.Empty(Application.OpenForms.OfType(Of frmexhibit)())
+                       ShowExhibit("8", True)
+                   End Sub,
+                   Sub()
+                       Dim exhibit As frmexhibit = OpenForm(Of frmexhibit)()
+                       Assert.Equal("8", exhibit.lblqid.Text)
+                       ' (409 - 511) / 2 + 100
+                       Assert.Equal(New Point(156, 49), exhibit.picexhibit.Location)
+                       Assert.False(exhibit.lbltime.Visible)
+                       OpenForm(Of frmmode)().butexit.PerformClick()
+                   End Sub)
+    End Sub
+End Class
