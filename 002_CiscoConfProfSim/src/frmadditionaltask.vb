@@ -573,7 +573,7 @@ Public Class frmadditionaltask
     ''' Same row and column lookup as fetch_vtypass, for 'user_pass'. Also used as the enable secret
     ''' on the "ro" grid.
     ''' </summary>
-    Private Function fetch_secret_password() As String
+    Friend Shared Function fetch_secret_password() As String
         Dim da As OleDbDataAdapter
         Dim dt As DataTable = New DataTable()
         Dim strsecret As String = ""
@@ -592,7 +592,7 @@ Public Class frmadditionaltask
         dt.Rows.Clear()
         Return strsecret
     End Function
-    Private Function fetch_username() As String
+    Friend Shared Function fetch_username() As String
         Dim da As OleDbDataAdapter
         Dim dt As DataTable = New DataTable()
         Dim strusername As String = ""
@@ -611,7 +611,7 @@ Public Class frmadditionaltask
         dt.Rows.Clear()
         Return strusername
     End Function
-    Private Function fetch_devicehostname() As String
+    Friend Shared Function fetch_devicehostname() As String
         Dim da As OleDbDataAdapter
         Dim dt As DataTable = New DataTable()
         Dim strhstname As String = ""
@@ -630,7 +630,7 @@ Public Class frmadditionaltask
         dt.Rows.Clear()
         Return strhstname
     End Function
-    Private Function fetch_bannername() As String
+    Friend Shared Function fetch_bannername() As String
         Dim da As OleDbDataAdapter
         Dim dt As DataTable = New DataTable()
         Dim strbannername As String = ""
@@ -692,7 +692,7 @@ Public Class frmadditionaltask
     ''' Uses column 8 of the first aaaservtbl row. 0 when the device has no row or the value is
     ''' DBNull.
     ''' </summary>
-    Private Function fetch_privilegelevel() As String
+    Friend Shared Function fetch_privilegelevel() As String
         Dim privilegelevel As String = ""
         Dim intdevno As Integer = functoret_devnumfrom_routdevtable(deviceused)
         Dim intpriv As Integer
@@ -712,7 +712,7 @@ Public Class frmadditionaltask
     ''' Returns the first column of the first row whose dev_name matches. Returns 0 when none
     ''' matches, so later queries then look up device 0. A Nothing name is sent as "".
     ''' </summary>
-    Private Function functoret_devnumfrom_routdevtable(ByVal rout_dev As String) As Integer
+    Friend Shared Function functoret_devnumfrom_routdevtable(ByVal rout_dev As String) As Integer
         Dim cmdsearch As OleDbCommand
         Dim intdevno As Integer
         cmdsearch = New OleDbCommand("SELECT * from " & rdevtble & " where dev_name = ? ", con)

@@ -1,5 +1,11 @@
 Public Class ExhibitTests
 
+    Private Shared Sub NewPicture(ByVal name As String, ByVal width As Integer, ByVal height As Integer)
+        Using picture As New Bitmap(width, height)
+            picture.Save(IO.Path.Combine(Folder, name), Imaging.ImageFormat.Png)
+        End Using
+    End Sub
+
     Private Shared Sub ShowExhibit(ByVal qid As String, ByVal previousReport As Boolean)
         Dim mode As frmmode = OpenForm(Of frmmode)()
         mode.cboqid.SelectedIndex = mode.cboqid.FindStringExact(qid)
@@ -12,7 +18,7 @@ Public Class ExhibitTests
         NewPicture("wide.png", 447, 325)
         NewPicture("tall.png", 447, 511)
         NewDatabase("INSERT INTO Questions (QId, ExhibitPath) VALUES (7, 'wide.png'), (8, 'tall.png')")
-        RunProgram(Sub()
+        RunProgram({}, Sub()
                        OpenForm(Of frmexnetsim)().rdoexsim.Checked = True
                        OpenForm(Of frmexnetsim)().butnext.PerformClick()
                    End Sub,

@@ -4,7 +4,7 @@ Public Class LauncherTests
 
     <Fact>
     Public Sub Start_opens_on_the_launcher()
-        RunProgram(Sub()
+        RunProgram({}, Sub()
                        Dim launcher As frmexnetsim = OpenForm(Of frmexnetsim)()
                        Assert.Equal(1, Application.OpenForms.Count)
                        Assert.True(launcher.Visible)
@@ -17,7 +17,7 @@ Public Class LauncherTests
         Dim simulatorOutput As String = Path.Combine(Folder, "CCNASim-Demo.txt")
         Dim shown As New List(Of String)
         File.Delete(simulatorOutput)
-        RunProgram(Sub()
+        RunProgram({}, Sub()
                        Dim launcher As frmexnetsim = OpenForm(Of frmexnetsim)()
                        AddHandler launcher.VisibleChanged, Sub() shown.Add(launcher.Visible & " " & File.Exists(simulatorOutput))
                        launcher.rdonetsim.Checked = True
@@ -31,7 +31,7 @@ Public Class LauncherTests
     <Fact>
     Public Sub ExamSimulator_opens_the_mode_page_and_closes_the_launcher()
         NewDatabase()
-        RunProgram(Sub()
+        RunProgram({}, Sub()
                        OpenForm(Of frmexnetsim)().rdoexsim.Checked = True
                        OpenForm(Of frmexnetsim)().butnext.PerformClick()
                    End Sub,
@@ -44,7 +44,7 @@ Public Class LauncherTests
 
     <Fact>
     Public Sub Back_goes_to_the_single_user_page_whose_Next_brings_the_launcher_back()
-        RunProgram(Sub() OpenForm(Of frmexnetsim)().butback.PerformClick(),
+        RunProgram({}, Sub() OpenForm(Of frmexnetsim)().butback.PerformClick(),
                    Sub()
                        Assert.Empty(Application.OpenForms.OfType(Of frmexnetsim)())
                        OpenForm(Of frmsingleuser)().butnext.PerformClick()
@@ -57,7 +57,7 @@ Public Class LauncherTests
 
     <Fact>
     Public Sub Exit_closes_every_form_and_ends_the_program()
-        RunProgram(Sub() OpenForm(Of frmexnetsim)().butexit.PerformClick())
+        RunProgram({}, Sub() OpenForm(Of frmexnetsim)().butexit.PerformClick())
         Assert.Equal(0, Application.OpenForms.Count)
     End Sub
 End Class
