@@ -8,7 +8,7 @@ cd "$(dirname "$0")"
 part=$1
 shift
 source=$(echo 0*_"$part"/src)
-dotnet build "$source" -nologo -v q
+dotnet build "$source" -nologo -v q -clp:ErrorsOnly
 cd "$source/bin/Debug/net48"
 [ -f "$part.mdb" ] || sqlite3 "$part.mdb" < "../../../$part.sql"
 FONTCONFIG_FILE=$OLDPWD/fonts.conf exec mono "$part.exe" "$@"

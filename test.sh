@@ -13,7 +13,7 @@ if [ ${#missing[@]} -gt 0 ]; then
 fi
 tests=()
 for project in */tests/*.Tests/*.Tests.vbproj; do
-    dotnet build "$project" -nologo -v q
+    dotnet build "$project" -nologo -v q -clp:ErrorsOnly
     name=$(basename "$project" .vbproj)
     tests+=("$(dirname "$project")/bin/Debug/net48/$name.dll")
 done
