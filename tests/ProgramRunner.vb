@@ -1,5 +1,3 @@
-Imports System.IO
-Imports System.Reflection
 Imports Mono.Data.Sqlite
 
 ' The forms share one message loop, so the tests take turns.
@@ -42,8 +40,8 @@ Public Module ProgramRunner
             End Sub
         takeNext()
         Try
-            Assembly.Load(Program).EntryPoint.Invoke(Nothing, New Object() {args})
-        Catch ex As TargetInvocationException
+            Reflection.Assembly.Load(Program).EntryPoint.Invoke(Nothing, New Object() {args})
+        Catch ex As Reflection.TargetInvocationException
             failure = If(failure, ex.InnerException)
         End Try
         pending.Dispose()

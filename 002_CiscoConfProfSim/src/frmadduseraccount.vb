@@ -16,13 +16,14 @@ Public Class frmadduseraccount
     Private Sub butok_Click(sender As System.Object, e As System.EventArgs) Handles butok.Click
         save_variable("user_name", txtusername.Text)
         save_variable("user_pass", txtpassword.Text)
+        Dim intdevno As Integer = frmadditionaltask.functoret_devnumfrom_routdevtable(deviceused)
         Dim cmdprivlevel As New OleDb.OleDbCommand("UPDATE aaaservtbl SET priv_level = ? WHERE dev_no = ?", con)
         cmdprivlevel.Parameters.AddWithValue("?", CInt(nudprivlevel.Value))
-        cmdprivlevel.Parameters.AddWithValue("?", frmadditionaltask.functoret_devnumfrom_routdevtable(deviceused))
+        cmdprivlevel.Parameters.AddWithValue("?", intdevno)
         If cmdprivlevel.ExecuteNonQuery() = 0 Then
             cmdprivlevel = New OleDb.OleDbCommand("INSERT INTO aaaservtbl (priv_level, dev_no) VALUES (?, ?)", con)
             cmdprivlevel.Parameters.AddWithValue("?", CInt(nudprivlevel.Value))
-            cmdprivlevel.Parameters.AddWithValue("?", frmadditionaltask.functoret_devnumfrom_routdevtable(deviceused))
+            cmdprivlevel.Parameters.AddWithValue("?", intdevno)
             cmdprivlevel.ExecuteNonQuery()
         End If
         Close()
