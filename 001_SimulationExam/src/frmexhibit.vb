@@ -36,7 +36,8 @@ Public Class frmexhibit
     End Sub
     ''' <summary>
     ''' Sizes ctrl2 to wt by ht and centres it in ctrl1. Example: a 447x325 picture in the 758x409
-    ''' panel gets Left 156 and Top 42.
+    ''' panel gets Left 156 and Top 42. Left and Top are never below 0, since the panel scrolls only to
+    ''' the right and down.
     ''' </summary>
     Private Sub CenterPicture(ByVal ctrl1 As Control, ByVal ctrl2 As Control, ByVal wt As Integer, ByVal ht As Integer)
         Dim dblleft As Double
@@ -52,14 +53,15 @@ Public Class frmexhibit
             dbltop = (ctrl1.Height - ctrl2.Height) / 2
 
 
-            ctrl2.Left = dblleft
-            ' Here the centred top is negative, so 100 is added to it.
-            ctrl2.Top = dbltop + 100
+            ctrl2.Left = Math.Max(dblleft, 0)
+            ' Here the centred top is negative, so 100 is added to it; a top still above the panel
+            ' becomes 0.
+            ctrl2.Top = Math.Max(dbltop + 100, 0)
         Else
             dblleft = (ctrl1.Width - ctrl2.Width) / 2
             dbltop = (ctrl1.Height - ctrl2.Height) / 2
 
-            ctrl2.Left = dblleft
+            ctrl2.Left = Math.Max(dblleft, 0)
             ctrl2.Top = dbltop
 
         End If

@@ -22,6 +22,7 @@ Public Class frmexnetsim
             ' WaitForExit blocks this thread until the simulator closes, so the hidden form
             ' reappears only then.
             pr.WaitForExit()
+            pr.Dispose()
             Me.Show()
 
         ElseIf rdoexsim.Checked Then

@@ -58,7 +58,7 @@ CREATE TABLE Namd_Aclist (
     ref_dev INTEGER
 );
 
--- The rules of the named access lists.
+-- The rules of the named access lists; a rule that does not deny permits.
 CREATE TABLE Namd_Aclist_Det (
     rule_no INTEGER,
     deny BOOLEAN,

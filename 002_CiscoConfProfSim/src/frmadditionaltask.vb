@@ -136,15 +136,15 @@ Public Class frmadditionaltask
         dgaclprop.Columns.Add("col5", "Log")
 
 
-        dgaclprop.Columns(3).Width = 150
+        dgaclprop.Columns(4).Width = 150
         dgaclprop.Columns.Add("col6", "Attribute")
 
 
-        dgaclprop.Columns(3).Width = 150
+        dgaclprop.Columns(5).Width = 150
         dgaclprop.Columns.Add("col7", "Description")
 
 
-        dgaclprop.Columns(3).Width = 150
+        dgaclprop.Columns(6).Width = 150
     End Sub
     Private Sub fetch_extendedacldet(ByVal dev_id As Integer, ByVal i As Integer)
         Dim cmdsearch As OleDbCommand
@@ -357,6 +357,8 @@ Public Class frmadditionaltask
         While ssdrsearch.Read
 
             bln_deny = ssdrsearch.Item(1)
+            ' The rule has one flag: a rule that does not deny permits.
+            bln_permit = Not bln_deny
 
             int_nammd_restRules = ssdrsearch.Item(0)
             str_acl_type = ssdrsearch.Item(2)

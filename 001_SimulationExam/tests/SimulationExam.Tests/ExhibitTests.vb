@@ -17,7 +17,9 @@ Public Class ExhibitTests
     Public Sub Exhibit_shows_the_question_picture_centred_in_the_panel()
         NewPicture("wide.png", 447, 325)
         NewPicture("tall.png", 447, 511)
-        NewDatabase("INSERT INTO Questions (QId, ExhibitPath) VALUES (7, 'wide.png'), (8, 'tall.png')")
+        NewPicture("taller.png", 447, 700)
+        NewPicture("wider.png", 900, 325)
+        NewDatabase("INSERT INTO Questions (QId, ExhibitPath) VALUES (7, 'wide.png'), (8, 'tall.png'), (9, 'taller.png'), (10, 'wider.png')")
         RunProgram({}, Sub()
                        OpenForm(Of frmexnetsim)().rdoexsim.Checked = True
                        OpenForm(Of frmexnetsim)().butnext.PerformClick()
@@ -40,6 +42,17 @@ Public Class ExhibitTests
                        ' (409 - 511) / 2 + 100
                        Assert.Equal(New Point(156, 49), exhibit.picexhibit.Location)
                        Assert.False(exhibit.lbltime.Visible)
+                       exhibit.butclose.PerformClick()
+                       ShowExhibit("9", True)
+                   End Sub,
+                   Sub()
+                       ' A picture taller or wider than the panel starts at its top or left edge.
+                       Assert.Equal(New Point(156, 0), OpenForm(Of frmexhibit)().picexhibit.Location)
+                       OpenForm(Of frmexhibit)().butclose.PerformClick()
+                       ShowExhibit("10", True)
+                   End Sub,
+                   Sub()
+                       Assert.Equal(New Point(0, 42), OpenForm(Of frmexhibit)().picexhibit.Location)
                        OpenForm(Of frmmode)().butexit.PerformClick()
                    End Sub)
     End Sub

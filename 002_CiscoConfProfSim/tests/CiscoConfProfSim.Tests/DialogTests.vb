@@ -90,13 +90,14 @@ Public Class DialogTests
                   "INSERT INTO Namd_Aclist VALUES ('BLOCK', 'UA', 'permit', '-', 'e1', 1)",
                   "INSERT INTO Namd_Aclist_Det VALUES " &
                   "(10, 1, 'ip', '10.6.6.6', '0.0.0.0', 'ip', '-', '0.0.0.0', '255.255.255.255', '-', '-', 1), " &
-                  "(11, 1, 'tcp', '0.0.0.0', '255.255.255.255', '-', '-', '0.0.0.0', '255.255.255.255', '-', '-', 1)")
+                  "(11, 1, 'tcp', '0.0.0.0', '255.255.255.255', '-', '-', '0.0.0.0', '255.255.255.255', '-', '-', 1), " &
+                  "(12, 0, 'udp', '10.7.7.7', '0.0.0.0', '-', '-', '10.8.0.0', '0.0.255.255', '-', '-', 1)")
         Dim usedBy As String = " e0 inbound - e2 outbound e3 both inbound and outbound"
         RunProgram({"acl", "R1"},
                    Sub()
                        Dim lists As DataGridView = Dialog().dgdeviceprop
                        Dim rules As DataGridView = Dialog().dgaclprop
-                       Assert.Equal({8, 9}, {lists.Rows.Count, rules.Rows.Count})
+                       Assert.Equal({8, 10}, {lists.Rows.Count, rules.Rows.Count})
                        Assert.Equal({"5", usedBy, "Standard", "-"}, Row(lists, 0))
                        Assert.Equal({"104", usedBy, "Extended", "-"}, Row(lists, 6))
                        Assert.Equal({"BLOCK", " e1 outbound", "Named Access-List", "-"}, Row(lists, 7))
@@ -109,6 +110,7 @@ Public Class DialogTests
                        Assert.Equal({"deny", "10.4.0.0 0.0.255.255", "10.5.0.0 0.0.255.255", "-", "-", "-", "-"}, Row(rules, 6))
                        Assert.Equal({"deny", "10.6.6.6", "0.0.0.0 255.255.255.255", "ip", "", "", ""}, Row(rules, 7))
                        Assert.Equal({"deny", "any", "any", "tcp", "", "", ""}, Row(rules, 8))
+                       Assert.Equal({"permit", "10.7.7.7", "10.8.0.0 0.0.255.255", "udp", "", "", ""}, Row(rules, 9))
                        Dialog().butadd.PerformClick()
                        Assert.Empty(Application.OpenForms.OfType(Of frmadditionaltask)())
                    End Sub,
