@@ -21,13 +21,9 @@ Public Class frmadditionaltask
         Dim cmdsearch As OleDbCommand
         Dim sdrbigsearch As OleDbDataReader
 
-        Dim int_acl_num As Integer
         Dim i As Integer = 0
-        Dim bln_stdacl_standard As Boolean
-        Dim bln_stdacl_extended As Boolean
         Dim str_stdacl_permit As String
         Dim bln_stdacl_remark As Boolean
-        Dim str_stdacl_remarks As String
         Dim str_stdacl_ipadd As String
         Dim str_stdacl_submask As String
 
@@ -35,9 +31,6 @@ Public Class frmadditionaltask
 
 
         Dim int_namedacl_devid As Integer
-        Dim bln_currow_stdacl As Boolean
-        Dim bln_currow_extacl As Boolean
-        Dim bln_currow_namacl As Boolean
         dgdeviceprop.Rows.Clear()
         dgdeviceprop.Columns.Clear()
         dgdeviceprop.Columns.Add("col1", "Name/Number")
@@ -296,14 +289,10 @@ Public Class frmadditionaltask
     Private Sub fetch_namedacldet(ByVal dev_id As Integer, ByVal i As Integer)
         Dim cmdsearch As OleDbCommand
         Dim ssdrsearch As OleDbDataReader
-        Dim int_Tot_Namedact As Integer
         Dim str_nam_inbound_outbound As String = ""
 
         Dim str_namd_rest_outbound_acl_num As String
-        Dim int_namd_res_inbound_act_num As Boolean
         Dim str_namdrestinact_name As String
-        Dim int_nammdrestoutact_name As Integer
-        Dim str_Acl_rules_in_otb As String = ""
         cmdsearch = New OleDbCommand("select * from Namd_Aclist where ref_dev =" & dev_id, con)
         ssdrsearch = cmdsearch.ExecuteReader
         Dim str_acl_type As String = ""
@@ -403,7 +392,6 @@ Public Class frmadditionaltask
     Private Function fetchinboundandoutbound(ByVal devid As Integer) As String
         Dim cmdsearch As OleDbCommand
         Dim ssdrsearch As OleDbDataReader
-        Dim intnameoff As Integer
         Dim str_inbound_outbound As String = ""
         cmdsearch = New OleDbCommand("select int_name,in_acl_num,out_acl_num from " & riptbl & " where ref=" & devid, con)
         ssdrsearch = cmdsearch.ExecuteReader
@@ -509,7 +497,6 @@ Public Class frmadditionaltask
     ''' columns a second time, which is why Activated calls only fetch_mplsdet.
     ''' </summary>
     Private Sub populategridfor_mpls()
-        Dim i As Integer = 0
         dgdeviceprop.Columns(0).HeaderText = "Sr. No."
         dgdeviceprop.Columns(1).HeaderText = "Device Name"
         dgdeviceprop.Columns(2).HeaderText = "Interface Name"
@@ -695,7 +682,6 @@ Public Class frmadditionaltask
     ''' DBNull.
     ''' </summary>
     Friend Shared Function fetch_privilegelevel() As String
-        Dim privilegelevel As String = ""
         Dim intdevno As Integer = functoret_devnumfrom_routdevtable(deviceused)
         Dim intpriv As Integer
         Dim cmdprivlevel As OleDbCommand = New OleDbCommand("select * from aaaservtbl where dev_no=" & intdevno, con)
