@@ -5,17 +5,17 @@ Imports System.Data.OleDb
 ''' designer grid with no rows and both Add and Edit disabled.
 ''' </summary>
 Public Class frmadditionaltask
-    Dim strtemptext As String
+    Dim strmode As String
 
 
     ''' <summary>
-    ''' strtmptext is the mode string. It is read on Load, on every Activated and by the button
+    ''' The mode string, kept in strmode, is read on Load, on every Activated and by the button
     ''' handlers.
     ''' </summary>
-    Sub New(ByVal strtmptext As String)
+    Sub New(ByVal mode As String)
 
         InitializeComponent()
-        strtemptext = strtmptext
+        strmode = mode
     End Sub
     Private Sub populate_grid_for_acl()
         Dim cmdsearch As OleDbCommand
@@ -23,14 +23,14 @@ Public Class frmadditionaltask
 
         Dim i As Integer = 0
         Dim str_stdacl_permit As String
-        Dim bln_stdacl_remark As Boolean
+        Dim bln_stdacl_deny As Boolean
         Dim str_stdacl_ipadd As String
         Dim str_stdacl_submask As String
 
         Dim str_stdacl_inbound_outbound As String = ""
 
 
-        Dim int_namedacl_devid As Integer
+        Dim int_devid As Integer
         dgdeviceprop.Rows.Clear()
         dgdeviceprop.Columns.Clear()
         dgdeviceprop.Columns.Add("col1", "Name/Number")
@@ -49,7 +49,7 @@ Public Class frmadditionaltask
         addcolumns_to_aclgrid()
 
 
-        ' Same lookup as functoret_devnumfrom_routdevtable. int_namedacl_devid stays 0 if the
+        ' Same lookup as functoret_devnumfrom_routdevtable. int_devid stays 0 if the
         ' device is not found.
         cmdsearch = New OleDbCommand("SELECT [" & rdevtble & "].[dev_no]  FROM " & rdevtble & " where [" & rdevtble & "].[dev_name] = ? ", con)
         cmdsearch.Parameters.AddWithValue("@dev_name", If(deviceused, ""))
@@ -57,13 +57,13 @@ Public Class frmadditionaltask
         sdrbigsearch = cmdsearch.ExecuteReader
         If sdrbigsearch.HasRows Then
             sdrbigsearch.Read()
-            int_namedacl_devid = sdrbigsearch.Item(0)
+            int_devid = sdrbigsearch.Item(0)
 
 
         End If
         sdrbigsearch.Close()
 
-        cmdsearch = New OleDbCommand("SELECT * FROM access_list where ref_devce = " & int_namedacl_devid, con)
+        cmdsearch = New OleDbCommand("SELECT * FROM access_list where ref_devce = " & int_devid, con)
         sdrbigsearch = cmdsearch.ExecuteReader
         While sdrbigsearch.Read
             ' Rows go into dgdeviceprop and dgaclprop at the same index i, so row i of the rule
@@ -71,18 +71,18 @@ Public Class frmadditionaltask
             ' named entries are appended after these.
             dgdeviceprop.Rows.Add()
             dgdeviceprop.Rows(i).Cells(0).Value = sdrbigsearch.Item(0)
-            str_stdacl_inbound_outbound = fetchinboundandoutbound(int_namedacl_devid)
+            str_stdacl_inbound_outbound = fetchinboundandoutbound(int_devid)
             dgdeviceprop.Rows(i).Cells(1).Value = str_stdacl_inbound_outbound
             dgdeviceprop.Rows(i).Cells(2).Value = "Standard"
             dgdeviceprop.Rows(i).Cells(3).Value = "-"
 
-            bln_stdacl_remark = sdrbigsearch.Item(3)
+            bln_stdacl_deny = sdrbigsearch.Item(3)
 
             str_stdacl_ipadd = sdrbigsearch.Item(1)
             str_stdacl_submask = sdrbigsearch.Item(2)
 
             ' A true value in column 3 is shown as "deny" and a false one as "permit".
-            If bln_stdacl_remark = True Then
+            If bln_stdacl_deny = True Then
                 str_stdacl_permit = "deny"
             Else
                 str_stdacl_permit = "permit"
@@ -104,7 +104,7 @@ Public Class frmadditionaltask
             i = i + 1
         End While
         sdrbigsearch.Close()
-        fetch_extendedacldet(int_namedacl_devid, i)
+        fetch_extendedacldet(int_devid, i)
 
     End Sub
 
@@ -142,7 +142,7 @@ Public Class frmadditionaltask
     Private Sub fetch_extendedacldet(ByVal dev_id As Integer, ByVal i As Integer)
         Dim cmdsearch As OleDbCommand
         Dim ssdrsearch As OleDbDataReader
-        Dim int_extacl_Devid As Integer
+        Dim int_extacl_listnum As Integer
         Dim bln_ext_permit As Boolean
         Dim bln_ext_deny As Boolean
         Dim int_ext_acl_num As Integer
@@ -153,7 +153,7 @@ Public Class frmadditionaltask
         Dim str_ext_acl_destip As String
         Dim str_ext_acl_destmask As String
         Dim int_ext_acl_port As Integer
-        Dim str_inbound_outbound As String
+        Dim str_ext_acl_protocol As String
         Dim str_action As String = ""
 
         ' One list row and one rule row for each Ext_Aclist entry of the device. Column 7 is read
@@ -161,7 +161,7 @@ Public Class frmadditionaltask
         cmdsearch = New OleDbCommand("select * from Ext_Aclist where ref_device = " & dev_id, con)
         ssdrsearch = cmdsearch.ExecuteReader
         While ssdrsearch.Read
-            int_extacl_Devid = ssdrsearch.Item(0)
+            int_extacl_listnum = ssdrsearch.Item(0)
             bln_ext_permit = ssdrsearch.Item(1)
             bln_ext_deny = ssdrsearch.Item(2)
             str_ext_acl_service = ssdrsearch.Item(3)
@@ -172,7 +172,7 @@ Public Class frmadditionaltask
             str_ext_acl_destip = ssdrsearch.Item(8)
             str_ext_acl_destmask = ssdrsearch.Item(9)
 
-            str_inbound_outbound = ssdrsearch.Item(10)
+            str_ext_acl_protocol = ssdrsearch.Item(10)
 
             int_ext_acl_port = ssdrsearch.Item(11)
             ' If neither flag is set, str_action keeps the previous row's action, or "" on the
@@ -183,7 +183,7 @@ Public Class frmadditionaltask
                 str_action = "deny"
             End If
             dgdeviceprop.Rows.Add()
-            dgdeviceprop.Rows(i).Cells(0).Value = int_extacl_Devid
+            dgdeviceprop.Rows(i).Cells(0).Value = int_extacl_listnum
             Dim str_device_inbo_outbo As String = fetchinboundandoutbound(dev_id)
             dgdeviceprop.Rows(i).Cells(1).Value = str_device_inbo_outbo
             dgdeviceprop.Rows(i).Cells(2).Value = "Extended"
@@ -204,15 +204,15 @@ Public Class frmadditionaltask
 
                 ' "UA" in column 10 puts "-" in the Service column. Any other value is joined with
                 ' the port, e.g. "tcp" and 80 give "tcp 80".
-                If str_inbound_outbound <> "UA" Then
+                If str_ext_acl_protocol <> "UA" Then
                     dgaclprop.Rows(i).Cells(0).Value = str_action
                     dgaclprop.Rows(i).Cells(1).Value = "any"
                     dgaclprop.Rows(i).Cells(2).Value = str_ext_acl_destip
-                    dgaclprop.Rows(i).Cells(3).Value = str_inbound_outbound & " " & int_ext_acl_port
+                    dgaclprop.Rows(i).Cells(3).Value = str_ext_acl_protocol & " " & int_ext_acl_port
                     dgaclprop.Rows(i).Cells(4).Value = "-"
                     dgaclprop.Rows(i).Cells(5).Value = "-"
                     dgaclprop.Rows(i).Cells(6).Value = "-"
-                ElseIf str_inbound_outbound = "UA" Then
+                ElseIf str_ext_acl_protocol = "UA" Then
                     dgaclprop.Rows(i).Cells(0).Value = str_action
                     dgaclprop.Rows(i).Cells(1).Value = "any"
                     dgaclprop.Rows(i).Cells(2).Value = str_ext_acl_destip
@@ -224,15 +224,15 @@ Public Class frmadditionaltask
 
             ElseIf str_ext_acl_destip = "0.0.0.0" And str_ext_acl_destmask = "255.255.255.255" And str_ext_acl_srcmask = "0.0.0.0" Then
 
-                If str_inbound_outbound <> "UA" Then
+                If str_ext_acl_protocol <> "UA" Then
                     dgaclprop.Rows(i).Cells(0).Value = str_action
                     dgaclprop.Rows(i).Cells(1).Value = str_ext_acl_srcip
                     dgaclprop.Rows(i).Cells(2).Value = "any"
-                    dgaclprop.Rows(i).Cells(3).Value = str_inbound_outbound & " " & int_ext_acl_port
+                    dgaclprop.Rows(i).Cells(3).Value = str_ext_acl_protocol & " " & int_ext_acl_port
                     dgaclprop.Rows(i).Cells(4).Value = "-"
                     dgaclprop.Rows(i).Cells(5).Value = "-"
                     dgaclprop.Rows(i).Cells(6).Value = "-"
-                ElseIf str_inbound_outbound = "UA" Then
+                ElseIf str_ext_acl_protocol = "UA" Then
                     dgaclprop.Rows(i).Cells(0).Value = str_action
                     dgaclprop.Rows(i).Cells(1).Value = str_ext_acl_srcip
                     dgaclprop.Rows(i).Cells(2).Value = "any"
@@ -244,15 +244,15 @@ Public Class frmadditionaltask
 
             ElseIf str_ext_acl_destip = "0.0.0.0" And str_ext_acl_destmask = "255.255.255.255" And str_ext_acl_srcmask <> "0.0.0.0" Then
 
-                If str_inbound_outbound <> "UA" Then
+                If str_ext_acl_protocol <> "UA" Then
                     dgaclprop.Rows(i).Cells(0).Value = str_action
                     dgaclprop.Rows(i).Cells(1).Value = str_ext_acl_srcip & " " & str_ext_acl_srcmask
                     dgaclprop.Rows(i).Cells(2).Value = "any"
-                    dgaclprop.Rows(i).Cells(3).Value = str_inbound_outbound & " " & int_ext_acl_port
+                    dgaclprop.Rows(i).Cells(3).Value = str_ext_acl_protocol & " " & int_ext_acl_port
                     dgaclprop.Rows(i).Cells(4).Value = "-"
                     dgaclprop.Rows(i).Cells(5).Value = "-"
                     dgaclprop.Rows(i).Cells(6).Value = "-"
-                ElseIf str_inbound_outbound = "UA" Then
+                ElseIf str_ext_acl_protocol = "UA" Then
                     dgaclprop.Rows(i).Cells(0).Value = str_action
                     dgaclprop.Rows(i).Cells(1).Value = str_ext_acl_srcip & " " & str_ext_acl_srcmask
                     dgaclprop.Rows(i).Cells(2).Value = "any"
@@ -262,15 +262,15 @@ Public Class frmadditionaltask
                     dgaclprop.Rows(i).Cells(6).Value = "-"
                 End If
             Else
-                If str_inbound_outbound <> "UA" Then
+                If str_ext_acl_protocol <> "UA" Then
                     dgaclprop.Rows(i).Cells(0).Value = str_action
                     dgaclprop.Rows(i).Cells(1).Value = str_ext_acl_srcip & " " & str_ext_acl_srcmask
                     dgaclprop.Rows(i).Cells(2).Value = str_ext_acl_destip & " " & str_ext_acl_destmask
-                    dgaclprop.Rows(i).Cells(3).Value = str_inbound_outbound & " " & int_ext_acl_port
+                    dgaclprop.Rows(i).Cells(3).Value = str_ext_acl_protocol & " " & int_ext_acl_port
                     dgaclprop.Rows(i).Cells(4).Value = "-"
                     dgaclprop.Rows(i).Cells(5).Value = "-"
                     dgaclprop.Rows(i).Cells(6).Value = "-"
-                ElseIf str_inbound_outbound = "UA" Then
+                ElseIf str_ext_acl_protocol = "UA" Then
                     dgaclprop.Rows(i).Cells(0).Value = str_action
                     dgaclprop.Rows(i).Cells(1).Value = str_ext_acl_srcip & " " & str_ext_acl_srcmask
                     dgaclprop.Rows(i).Cells(2).Value = str_ext_acl_destip & " " & str_ext_acl_destmask
@@ -517,7 +517,7 @@ Public Class frmadditionaltask
         Dim bln_mplsenabled As Boolean
         Dim str_mplsenabled As String
         Dim i As Integer
-        Dim str_no_of_interface As String = ""
+        Dim str_interface_name As String = ""
         dgdeviceprop.Rows.Clear()
         ' This first row is filled in again by the first non-loopback interface, since i is still
         ' 0. So the grid keeps one empty row at the end, and shows only the device name when no
@@ -532,12 +532,12 @@ Public Class frmadditionaltask
         Dim sdrmplsprotdet As OleDbDataReader = cmdmplsprotdet.ExecuteReader
         Dim str_waninterfacestransfer As String
         While sdrmplsprotdet.Read
-            str_no_of_interface = sdrmplsprotdet.Item(1)
-            str_waninterfacestransfer = str_no_of_interface
+            str_interface_name = sdrmplsprotdet.Item(1)
+            str_waninterfacestransfer = str_interface_name
             str_waninterfacestransfer = functocheck_waninterfaces(str_waninterfacestransfer)
             ' Interfaces whose name contains "LOOPBACK", in any case, are skipped and do not
             ' advance the numbering.
-            If InStr(UCase(str_no_of_interface), "LOOPBACK") = 0 Then
+            If InStr(UCase(str_interface_name), "LOOPBACK") = 0 Then
                 dgdeviceprop.Rows.Add()
                 dgdeviceprop.Rows(i).Cells(0).Value = i + 1
                 dgdeviceprop.Rows(i).Cells(1).Value = deviceused
@@ -661,14 +661,14 @@ Public Class frmadditionaltask
         End If
         ' blnbutendis set to true blocks the user from closing this form and keeps Activated from
         ' enabling the buttons again.
-        If strtemptext = "ro" Or strtemptext = "mpls" Then
+        If strmode = "ro" Or strmode = "mpls" Then
             blnbutendis = True
 
             butadd.Enabled = False
             butedit.Enabled = False
             Dim frdevprop As frmdevproperties = New frmdevproperties
             frdevprop.Show()
-        ElseIf strtemptext = "ua" Then
+        ElseIf strmode = "ua" Then
             blnbutendis = True
             butadd.Enabled = False
             butedit.Enabled = False
@@ -714,13 +714,13 @@ Public Class frmadditionaltask
         Return intdevno
     End Function
     Private Sub butadd_Click(sender As System.Object, e As System.EventArgs) Handles butadd.Click
-        If strtemptext = "ua" Then
+        If strmode = "ua" Then
             blnbutendis = True
             butadd.Enabled = False
             butedit.Enabled = False
             Dim fruseracc As frmadduseraccount = New frmadduseraccount
             fruseracc.Show()
-        ElseIf strtemptext = "acl" Then
+        ElseIf strmode = "acl" Then
             ' The rule editor opens before this form is disposed. This form is not reopened here.
             Dim fraclrule As frmaclrule = New frmaclrule
             fraclrule.Show()
@@ -733,21 +733,21 @@ Public Class frmadditionaltask
     ''' rebuilt from the database each time, so returning from an editor shows current data.
     ''' </summary>
     Private Sub frmadditionaltask_Activated(sender As System.Object, e As System.EventArgs) Handles Me.Activated
-        If strtemptext = "ro" Then
+        If strmode = "ro" Then
             populate_grid_fordeviceprop()
-        ElseIf strtemptext = "ua" Then
+        ElseIf strmode = "ua" Then
             populate_grid_foruseraccounts()
-        ElseIf strtemptext = "vty" Then
+        ElseIf strmode = "vty" Then
             populate_grid_forvtylines()
-        ElseIf strtemptext = "acl" Then
+        ElseIf strmode = "acl" Then
             populate_grid_for_acl()
-        ElseIf strtemptext = "mpls" Then
+        ElseIf strmode = "mpls" Then
             fetch_mplsdet()
         End If
         ' Buttons are enabled again only while no editor has been opened. The "acl" and "ua" modes
         ' keep whatever state they have.
         If blnbutendis = False Then
-            If strtemptext = "mpls" Or strtemptext = "ro" Then
+            If strmode = "mpls" Or strmode = "ro" Then
                 butadd.Enabled = False
                 butedit.Enabled = True
                 butdelete.Enabled = False
@@ -786,17 +786,17 @@ Public Class frmadditionaltask
         ' show the rule grid.
         Me.Size = New System.Drawing.Size(633, 284)
         dgaclprop.Visible = False
-        If strtemptext = "ro" Then
+        If strmode = "ro" Then
             butedit.Enabled = True
             populate_grid_fordeviceprop()
             lbldevtext.Text = "Device Properties"
-        ElseIf strtemptext = "ua" Then
+        ElseIf strmode = "ua" Then
             populate_grid_foruseraccounts()
             butadd.Enabled = True
             butedit.Enabled = True
             butdelete.Enabled = True
             lbldevtext.Text = "User Accounts/View"
-        ElseIf strtemptext = "acl" Then
+        ElseIf strmode = "acl" Then
             Me.Size = New System.Drawing.Size(633, 516)
             populate_grid_for_acl()
             dgaclprop.Visible = True
@@ -804,7 +804,7 @@ Public Class frmadditionaltask
             butedit.Enabled = False
             butdelete.Enabled = False
             lbldevtext.Text = "Access Rules"
-        ElseIf strtemptext = "mpls" Then
+        ElseIf strmode = "mpls" Then
             butedit.Enabled = True
             populategridfor_mpls()
             lbldevtext.Text = "MPLS Properties"
