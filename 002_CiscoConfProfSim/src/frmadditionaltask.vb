@@ -184,8 +184,7 @@ Public Class frmadditionaltask
             End If
             dgdeviceprop.Rows.Add()
             dgdeviceprop.Rows(i).Cells(0).Value = int_extacl_listnum
-            Dim str_device_inbo_outbo As String = fetchinboundandoutbound(dev_id)
-            dgdeviceprop.Rows(i).Cells(1).Value = str_device_inbo_outbo
+            dgdeviceprop.Rows(i).Cells(1).Value = fetchinboundandoutbound(dev_id)
             dgdeviceprop.Rows(i).Cells(2).Value = "Extended"
             dgdeviceprop.Rows(i).Cells(3).Value = "-"
 
@@ -467,8 +466,6 @@ Public Class frmadditionaltask
     ''' written, so rows 0 to 2 exist when filled.
     ''' </summary>
     Private Sub populate_grid_fordeviceprop()
-        Dim hostname As String = ""
-        Dim bannername As String = ""
         dgdeviceprop.Rows.Clear()
         dgdeviceprop.Rows.Add()
 
@@ -477,14 +474,12 @@ Public Class frmadditionaltask
         dgdeviceprop.Rows(0).Cells(1).Value = "Host Name"
         dgdeviceprop.Rows.Add()
 
-        hostname = fetch_devicehostname()
-        dgdeviceprop.Rows(0).Cells(2).Value = hostname
+        dgdeviceprop.Rows(0).Cells(2).Value = fetch_devicehostname()
 
         dgdeviceprop.Rows(1).Cells(0).Value = "2"
         dgdeviceprop.Rows(1).Cells(1).Value = "Banner"
         dgdeviceprop.Rows.Add()
-        bannername = fetch_bannername()
-        dgdeviceprop.Rows(1).Cells(2).Value = bannername
+        dgdeviceprop.Rows(1).Cells(2).Value = fetch_bannername()
         dgdeviceprop.Rows(2).Cells(0).Value = "3"
         dgdeviceprop.Rows(2).Cells(1).Value = "Enable Secret Password"
         dgdeviceprop.Rows(2).Cells(2).Value = fetch_secret_password()
@@ -533,8 +528,7 @@ Public Class frmadditionaltask
         Dim str_waninterfacestransfer As String
         While sdrmplsprotdet.Read
             str_interface_name = sdrmplsprotdet.Item(1)
-            str_waninterfacestransfer = str_interface_name
-            str_waninterfacestransfer = functocheck_waninterfaces(str_waninterfacestransfer)
+            str_waninterfacestransfer = functocheck_waninterfaces(str_interface_name)
             ' Interfaces whose name contains "LOOPBACK", in any case, are skipped and do not
             ' advance the numbering.
             If InStr(UCase(str_interface_name), "LOOPBACK") = 0 Then
@@ -759,18 +753,14 @@ Public Class frmadditionaltask
     End Sub
 
     Private Sub frmadditionaltask_FormClosing(sender As Object, e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
-        Dim cancel As Boolean = e.Cancel
-
         ' Only a close by the user can be cancelled. Closes for other reasons, such as application
         ' exit, always go through. blnisfrunning is cleared only when the close is allowed.
         Select Case e.CloseReason
             Case CloseReason.UserClosing
                 If blnbutendis = False Then
                     blnisfrunning = False
-                    cancel = False
                 Else
-                    cancel = True
-                    e.Cancel = cancel
+                    e.Cancel = True
 
                 End If
             Case Else
