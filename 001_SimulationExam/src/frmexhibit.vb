@@ -3,7 +3,7 @@
 ''' </summary>
 Public Class frmexhibit
     Private TempImage As Image  'saving the orignal size of the image
-    Private TempImage1 As String = ""
+    Private ImagePath As String = ""
     Private picWidth As Integer = 0
     Private picHeight As Integer = 0
 
@@ -22,7 +22,7 @@ Public Class frmexhibit
     Private Sub frmexhibit_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Call getconn()
         Call fetch_image()
-        picexhibit.Load(TempImage1)
+        picexhibit.Load(ImagePath)
         picWidth = picexhibit.Width
         picHeight = picexhibit.Height
 
@@ -48,7 +48,7 @@ Public Class frmexhibit
 
         If ctrl2.Height > ctrl1.Height Then
 
-            'picture width and height are less 
+            'picture taller than the panel
             dblleft = (ctrl1.Width - ctrl2.Width) / 2
             dbltop = (ctrl1.Height - ctrl2.Height) / 2
 
@@ -77,7 +77,7 @@ Public Class frmexhibit
         If dtrfetch.HasRows Then
             dtrfetch.Read()
             'store image URL in a variable
-            TempImage1 = IO.Path.Combine(My.Application.Info.DirectoryPath, dtrfetch("ExhibitPath"))
+            ImagePath = IO.Path.Combine(My.Application.Info.DirectoryPath, dtrfetch("ExhibitPath"))
 
         End If
         dtrfetch.Close()
@@ -97,7 +97,6 @@ Public Class frmexhibit
         Call fetch_image()
         mheight = TempImage.Height
         mwidth = TempImage.Width
-        ratio = 1
         'start with a default ratio of 1
         'Do not want to resize if both image height and width
         'are shorter than your PictureBox
